@@ -991,6 +991,8 @@ Public Class Form1
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Disabled first so the tick runs once per command. PicaxeWrite arms it again.
         Timer1.Enabled = False
+        ' Mono never raises DataReceived, so a reply still waiting in the port is read here.
+        If recmessage = "" AndAlso SerialPort1.BytesToRead > 0 Then Receiver(Nothing, Nothing)
         ' Converts the recieved string to a message
         If recmessage = "00" Then recmessage = "0"
         If recmessage = "01" Then recmessage = "1"
