@@ -28,8 +28,10 @@ Public Class Form1
             Using sr As StreamReader = New StreamReader("c:\Remote Station Control\SOLDAVIOStaAntContConfig.txt")
                 cfgFile = sr.ReadLine()
             End Using
+            ' An empty file holds no configuration line, so it is taken as a missing one.
+            If cfgFile Is Nothing Then Throw New EndOfStreamException()
         Catch ex As Exception
-            ' If the file is missing or unreadable, the setup screen opens and then End stops the
+            ' If the file is missing, empty or unreadable, the setup screen opens and then End stops the
             ' program. A new file only takes effect on the next start.
             Dim result = MessageBox.Show("Could not find the file: c:\Remote Station Control\SOLDAVIOStaAntContConfig.txt. This configuration file must be located in the C:\Remote Station Control folder on the couputer running this program. Transferring control to the Configure Screen to build and save this file.")
             Dim form As New Form2()
@@ -383,7 +385,8 @@ Public Class Form1
         ContAllColor()
 
         ' The following section writes Serial data to the PICAXE to set it up to match the last saved configuration
-        If selectedant = "0" Then cmdwrite = "22"
+        ' Any value other than "1" to "6" grounds, as the setup screen shows it.
+        cmdwrite = "22"
         If selectedant = "1" Then cmdwrite = "16"
         If selectedant = "2" Then cmdwrite = "17"
         If selectedant = "3" Then cmdwrite = "18"
@@ -925,7 +928,7 @@ Public Class Form1
 
     ''' <summary>
     ''' When all seven controls are "0", the all-off row is lit and contall becomes "1". Otherwise
-    ''' only the text changes, and contall is not reset here.
+    ''' the text changes and contall becomes "0".
     ''' </summary>
     Private Sub ContAllColor()
         If cont1 = "0" And cont2 = "0" And cont3 = "0" And cont4 = "0" _
@@ -936,6 +939,7 @@ Public Class Form1
             contall = "1"
         Else
             ctrlTextBoxAll.Text = "Turn Off All Controls?"
+            contall = "0"
         End If
 
     End Sub
@@ -961,12 +965,13 @@ Public Class Form1
 
     ''' <summary>
     ''' IPClient must be written as an IP address, because IPAddress.Parse does no host-name lookup.
-    ''' If the connection fails, the setup screen opens and the program ends.
+    ''' If the address does not parse or the connection fails, the setup screen opens and the
+    ''' program ends.
     ''' </summary>
     Private Sub StartClient()
 
-        Dim ip As IPAddress = IPAddress.Parse(IPClient)
         Try
+            Dim ip As IPAddress = IPAddress.Parse(IPClient)
             _Connection = New ConnectionInfo(ip, Firewallport, AddressOf InvokeAppendOutput)
 
             _Connection.AwaitData()

@@ -61,15 +61,16 @@ Public Class Form2
                 
         Try
             Using MyReader As New System.IO.StreamReader("c:\Remote Station Control\SOLDAVIOStaAntContConfig.txt")
-                ' Only the first line is read. Anything after it in the file is ignored.
-                cfgFile = MyReader.ReadLine()
+                ' Only the first line is read. Anything after it in the file is ignored. An empty file
+                ' gives an empty line, which leaves every field at its default.
+                cfgFile = If(MyReader.ReadLine(), "")
             End Using
         Catch ex As Exception
             MessageBox.Show("Resetting the configuration to null for all variables")
             ' If the read fails for any reason, this default line is used instead. It keeps the
             ' 26-field layout: client mode off, all names and the port blank, antenna grounded, no
             ' single control chosen, and "all controls" set.
-            cfgFile = ";;0;;;;;;;;;;;;;;;;;0;0;0;0;0;0;0;0;1;"
+            cfgFile = ";;0;;;;;;;;;;;;;;;0;0;0;0;0;0;0;0;1;"
         End Try
     
         'Reading in the File
@@ -497,6 +498,7 @@ Public Class Form2
 
     ''' <summary>
     ''' Resets every individual flag to "0" and clears the seven boxes, leaving only "all" in force.
+    ''' A click on the box while it is checked keeps it checked.
     ''' </summary>
     Private Sub ctrlCheckBoxAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctrlCheckBoxAll.Click
         'Selected All Controls or none is checked
@@ -516,6 +518,7 @@ Public Class Form2
         ctrlCheckBox5.Checked = False
         ctrlCheckBox6.Checked = False
         ctrlCheckBox7.Checked = False
+        ctrlCheckBoxAll.Checked = True
     End Sub
 
     ''' <summary>
@@ -621,14 +624,15 @@ Public Class Form2
     End Sub
 
     ''' <summary>
-    ''' Grounding sets selectedant to "0" and clears all six antenna boxes.
+    ''' Grounding sets selectedant to "0", keeps the ground box checked and clears all six antenna
+    ''' boxes.
     ''' </summary>
     Private Sub antCheckBoxGnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles antCheckBoxGnd.Click
         'Antenna is grounded
         If selectedant <> "0" Then
             selectedant = "0"
-            antCheckBoxGnd.Checked = True
         End If
+        antCheckBoxGnd.Checked = True
         antCheckBox1.Checked = False
         antCheckBox2.Checked = False
         antCheckBox3.Checked = False
@@ -649,6 +653,7 @@ Public Class Form2
         Else
             ctrlCheckBox1.Enabled = False
             ctrlCheckBox1.Checked = False
+            selcont1 = "0"
         End If
         ' If this edit left no control chosen, the "all" box is checked. selcontall itself is not
         ' changed here.
@@ -665,6 +670,7 @@ Public Class Form2
         Else
             ctrlCheckBox2.Enabled = False
             ctrlCheckBox2.Checked = False
+            selcont2 = "0"
         End If
         If selcont1 = "0" And selcont2 = "0" And selcont3 = "0" And selcont4 = "0" And selcont5 = "0" And selcont6 = "0" And selcont7 = "0" Then
             ctrlCheckBoxAll.Checked = True
@@ -679,6 +685,7 @@ Public Class Form2
         Else
             ctrlCheckBox3.Enabled = False
             ctrlCheckBox3.Checked = False
+            selcont3 = "0"
         End If
         If selcont1 = "0" And selcont2 = "0" And selcont3 = "0" And selcont4 = "0" And selcont5 = "0" And selcont6 = "0" And selcont7 = "0" Then
             ctrlCheckBoxAll.Checked = True
@@ -693,6 +700,7 @@ Public Class Form2
         Else
             ctrlCheckBox4.Enabled = False
             ctrlCheckBox4.Checked = False
+            selcont4 = "0"
         End If
         If selcont1 = "0" And selcont2 = "0" And selcont3 = "0" And selcont4 = "0" And selcont5 = "0" And selcont6 = "0" And selcont7 = "0" Then
             ctrlCheckBoxAll.Checked = True
@@ -707,6 +715,7 @@ Public Class Form2
         Else
             ctrlCheckBox5.Enabled = False
             ctrlCheckBox5.Checked = False
+            selcont5 = "0"
         End If
         If selcont1 = "0" And selcont2 = "0" And selcont3 = "0" And selcont4 = "0" And selcont5 = "0" And selcont6 = "0" And selcont7 = "0" Then
             ctrlCheckBoxAll.Checked = True
@@ -721,6 +730,7 @@ Public Class Form2
         Else
             ctrlCheckBox6.Enabled = False
             ctrlCheckBox6.Checked = False
+            selcont6 = "0"
         End If
         If selcont1 = "0" And selcont2 = "0" And selcont3 = "0" And selcont4 = "0" And selcont5 = "0" And selcont6 = "0" And selcont7 = "0" Then
             ctrlCheckBoxAll.Checked = True
@@ -735,6 +745,7 @@ Public Class Form2
         Else
             ctrlCheckBox7.Enabled = False
             ctrlCheckBox7.Checked = False
+            selcont7 = "0"
         End If
         If selcont1 = "0" And selcont2 = "0" And selcont3 = "0" And selcont4 = "0" And selcont5 = "0" And selcont6 = "0" And selcont7 = "0" Then
             ctrlCheckBoxAll.Checked = True
@@ -808,8 +819,9 @@ Public Class Form2
         & selcont7 & ";" _
         & selcontall & ";"
 
-        ' The folder must already exist, because this constructor does not create it. The file is
+        ' The folder is created first, because this constructor does not create it. The file is
         ' overwritten rather than appended to.
+        Directory.CreateDirectory(Path.GetDirectoryName(Path.GetFullPath("c:\Remote Station Control\SOLDAVIOStaAntContConfig.txt")))
         Dim writer As StreamWriter = New StreamWriter("c:\Remote Station Control\SOLDAVIOStaAntContConfig.txt")
         writer.Write(confFile)
         writer.Close()

@@ -26,6 +26,28 @@ Public Class Form2Tests
     End Sub
 
     <Fact>
+    Public Sub AnEmptyOrMissingFileLoadsAndSavesTheDefaultLine()
+        Const defaults As String = ";;0;;;;;;;;;;;;;;;0;0;0;0;0;0;0;0;1;"
+        OnUiThread(Sub()
+                       Dim setup As Form2 = Shown(Of Form2)("")
+                       Assert.True(setup.ctrlCheckBoxAll.Checked)
+                       Assert.True(setup.antCheckBoxGnd.Checked)
+                       setup.confSaveButton.PerformClick()
+                       Assert.Equal(defaults, File.ReadAllText(ConfigName))
+                       ' With no file, its message is answered and the default line is loaded.
+                       File.Delete(ConfigName)
+                       Dim answer As New Timer With {.Interval = 50, .Enabled = True}
+                       AddHandler answer.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) TypeOf f IsNot Form2).ToList().ForEach(Sub(f) f.Close())
+                       setup = New Form2()
+                       setup.Show()
+                       answer.Stop()
+                       Assert.True(setup.ctrlCheckBoxAll.Checked)
+                       setup.confSaveButton.PerformClick()
+                       Assert.Equal(defaults, File.ReadAllText(ConfigName))
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PortListHoldsThisMachinesPortsAndSelectsTheSavedOne()
         Dim ports As String() = SerialPort.GetPortNames()
         Dim saved As String = If(ports.Length > 0, ports.Last(), "/dev/ttyUSB9")
@@ -64,8 +86,12 @@ Public Class Form2Tests
                        Raise(setup.ctrlCheckBox7, "OnClick")
                        Raise(setup.ctrlCheckBoxAll, "OnClick")
                        Assert.False(setup.ctrlCheckBox7.Checked)
+                       ' Clearing a chosen control's name drops its choice as well.
+                       Raise(setup.ctrlCheckBox3, "OnClick")
+                       Raise(setup.ctrlCheckBox7, "OnClick")
+                       setup.confCont3.Text = ""
                        setup.confSaveButton.PerformClick()
-                       Assert.Equal(ConfigLine("", "0", "", "0", "0000000", "1").Replace("Rotor", "Preamp"), File.ReadAllText(ConfigName))
+                       Assert.Equal(ConfigLine("", "0", "", "0", "0000001", "0").Replace("Rotor", "Preamp").Replace("Tuner", ""), File.ReadAllText(ConfigName))
                    End Sub)
     End Sub
 
