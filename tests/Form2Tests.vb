@@ -35,11 +35,9 @@ Public Class Form2Tests
                        setup.confSaveButton.PerformClick()
                        Assert.Equal(defaults, File.ReadAllText(ConfigName))
                        ' With no file, its message is answered and the default line is loaded.
-                       File.Delete(ConfigName)
                        Dim answer As New Timer With {.Interval = 50, .Enabled = True}
                        AddHandler answer.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) TypeOf f IsNot Form2).ToList().ForEach(Sub(f) f.Close())
-                       setup = New Form2()
-                       setup.Show()
+                       setup = Shown(Of Form2)(Nothing)
                        answer.Stop()
                        Assert.True(setup.ctrlCheckBoxAll.Checked)
                        setup.confSaveButton.PerformClick()

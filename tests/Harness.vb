@@ -46,12 +46,12 @@ Friend Module Harness
         Return String.Concat(fields.Select(Function(f) f & ";"))
     End Function
 
-    ''' <summary>Writes the line into a new working folder and shows the form there.</summary>
+    ''' <summary>Writes the line into a new working folder, or no file when it is Nothing, and shows the form there.</summary>
     Public Function Shown(Of T As {Form, New})(ByVal line As String) As T
         Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(folder)
         Environment.CurrentDirectory = folder
-        File.WriteAllText(ConfigName, line)
+        If line IsNot Nothing Then File.WriteAllText(ConfigName, line)
         Dim form As New T()
         Kept.Add(form)
         form.Show()
