@@ -33,7 +33,7 @@ Public Class Form1
         Catch ex As Exception
             ' If the file is missing, empty or unreadable, the setup screen opens and then End stops the
             ' program. A new file only takes effect on the next start.
-            Dim result = MessageBox.Show("Could not find the file: c:\Remote Station Control\SOLDAVIOStaAntContConfig.txt. This configuration file must be located in the C:\Remote Station Control folder on the couputer running this program. Transferring control to the Configure Screen to build and save this file.")
+            MessageBox.Show("Could not find the file: c:\Remote Station Control\SOLDAVIOStaAntContConfig.txt. This configuration file must be located in the C:\Remote Station Control folder on the couputer running this program. Transferring control to the Configure Screen to build and save this file.")
             Dim form As New Form2()
             form.StartPosition = FormStartPosition.CenterScreen
             form.ShowDialog()
@@ -272,7 +272,7 @@ Public Class Form1
         ' server over TCP instead.
         If clientConfiged = "0" Then
             If comport = "" Then
-                Dim result = MessageBox.Show("No com port has been selected.  Transferring control to the Configure Screen to set the com port")
+                MessageBox.Show("No com port has been selected.  Transferring control to the Configure Screen to set the com port")
                 Dim form As New Form2()
                 form.StartPosition = FormStartPosition.CenterScreen
                 form.ShowDialog()
@@ -301,7 +301,7 @@ Public Class Form1
                 ServerTextBox.Visible = False
 
             Catch ex As Exception
-                Dim result = MessageBox.Show("The com port does not exist or is not available. A valid and available com port must be selected and saved in the configuration file. Transferring control to the Configure Screen to set the correct com port.")
+                MessageBox.Show("The com port does not exist or is not available. A valid and available com port must be selected and saved in the configuration file. Transferring control to the Configure Screen to set the correct com port.")
                 Dim form As New Form2()
                 form.StartPosition = FormStartPosition.CenterScreen
                 form.ShowDialog()
@@ -977,7 +977,7 @@ Public Class Form1
             _Connection.AwaitData()
 
         Catch ex As Exception
-            Dim result = MessageBox.Show(ex.Message + "   The SOLDAVIO Server must be running on the host computer before atempting to connect from the remote computer.  Transfering control to the Configure Screen to verify the correct IP Address and Firewall port have been selected.")
+            MessageBox.Show(ex.Message + "   The SOLDAVIO Server must be running on the host computer before atempting to connect from the remote computer.  Transfering control to the Configure Screen to verify the correct IP Address and Firewall port have been selected.")
             Dim form As New Form2
             form.StartPosition = FormStartPosition.CenterScreen
             form.ShowDialog()
