@@ -71,12 +71,11 @@ Public Class Form1
                     Case 4
                         antTextBox1.Text = confstr
                         ' An empty name disables its button, so an unused antenna or control
-                        ' cannot be clicked. The string "False" is converted to Boolean on
-                        ' assignment.
+                        ' cannot be clicked.
                         If antTextBox1.Text = "" Then
-                            antButton1.Enabled = "False"
+                            antButton1.Enabled = False
                         Else
-                            antButton1.Enabled = "True"
+                            antButton1.Enabled = True
                         End If
 
                         confstr = ""
@@ -85,9 +84,9 @@ Public Class Form1
                     Case 5
                         antTextBox2.Text = confstr
                         If antTextBox2.Text = "" Then
-                            antButton2.Enabled = "False"
+                            antButton2.Enabled = False
                         Else
-                            antButton2.Enabled = "True"
+                            antButton2.Enabled = True
                         End If
 
                         confstr = ""
@@ -96,9 +95,9 @@ Public Class Form1
                     Case 6
                         antTextBox3.Text = confstr
                         If antTextBox3.Text = "" Then
-                            antButton3.Enabled = "False"
+                            antButton3.Enabled = False
                         Else
-                            antButton3.Enabled = "True"
+                            antButton3.Enabled = True
                         End If
 
                         confstr = ""
@@ -107,9 +106,9 @@ Public Class Form1
                     Case 7
                         antTextBox4.Text = confstr
                         If antTextBox4.Text = "" Then
-                            antButton4.Enabled = "False"
+                            antButton4.Enabled = False
                         Else
-                            antButton4.Enabled = "True"
+                            antButton4.Enabled = True
                         End If
 
                         confstr = ""
@@ -118,9 +117,9 @@ Public Class Form1
                     Case 8
                         antTextBox5.Text = confstr
                         If antTextBox5.Text = "" Then
-                            antButton5.Enabled = "False"
+                            antButton5.Enabled = False
                         Else
-                            antButton5.Enabled = "True"
+                            antButton5.Enabled = True
                         End If
 
                         confstr = ""
@@ -129,9 +128,9 @@ Public Class Form1
                     Case 9
                         antTextBox6.Text = confstr
                         If antTextBox6.Text = "" Then
-                            antButton6.Enabled = "False"
+                            antButton6.Enabled = False
                         Else
-                            antButton6.Enabled = "True"
+                            antButton6.Enabled = True
                         End If
 
                         confstr = ""
@@ -140,9 +139,9 @@ Public Class Form1
                     Case 10
                         ctrlTextBox1.Text = confstr
                         If ctrlTextBox1.Text = "" Then
-                            ctrlButton1.Enabled = "False"
+                            ctrlButton1.Enabled = False
                         Else
-                            ctrlButton1.Enabled = "True"
+                            ctrlButton1.Enabled = True
                         End If
 
                         confstr = ""
@@ -151,9 +150,9 @@ Public Class Form1
                     Case 11
                         ctrlTextBox2.Text = confstr
                         If ctrlTextBox2.Text = "" Then
-                            ctrlButton2.Enabled = "False"
+                            ctrlButton2.Enabled = False
                         Else
-                            ctrlButton2.Enabled = "True"
+                            ctrlButton2.Enabled = True
                         End If
 
                         confstr = ""
@@ -162,9 +161,9 @@ Public Class Form1
                     Case 12
                         ctrlTextBox3.Text = confstr
                         If ctrlTextBox3.Text = "" Then
-                            ctrlButton3.Enabled = "False"
+                            ctrlButton3.Enabled = False
                         Else
-                            ctrlButton3.Enabled = "True"
+                            ctrlButton3.Enabled = True
                         End If
 
                         number = number + 1
@@ -173,9 +172,9 @@ Public Class Form1
                     Case 13
                         ctrlTextBox4.Text = confstr
                         If ctrlTextBox4.Text = "" Then
-                            ctrlButton4.Enabled = "False"
+                            ctrlButton4.Enabled = False
                         Else
-                            ctrlButton4.Enabled = "True"
+                            ctrlButton4.Enabled = True
                         End If
 
                         number = number + 1
@@ -184,9 +183,9 @@ Public Class Form1
                     Case 14
                         ctrlTextBox5.Text = confstr
                         If ctrlTextBox5.Text = "" Then
-                            ctrlButton5.Enabled = "False"
+                            ctrlButton5.Enabled = False
                         Else
-                            ctrlButton5.Enabled = "True"
+                            ctrlButton5.Enabled = True
                         End If
 
                         number = number + 1
@@ -195,9 +194,9 @@ Public Class Form1
                     Case 15
                         ctrlTextBox6.Text = confstr
                         If ctrlTextBox6.Text = "" Then
-                            ctrlButton6.Enabled = "False"
+                            ctrlButton6.Enabled = False
                         Else
-                            ctrlButton6.Enabled = "True"
+                            ctrlButton6.Enabled = True
                         End If
 
                         number = number + 1
@@ -206,9 +205,9 @@ Public Class Form1
                     Case 16
                         ctrlTextBox7.Text = confstr
                         If ctrlTextBox7.Text = "" Then
-                            ctrlButton7.Enabled = "False"
+                            ctrlButton7.Enabled = False
                         Else
-                            ctrlButton7.Enabled = "True"
+                            ctrlButton7.Enabled = True
                         End If
 
                         number = number + 1
@@ -284,11 +283,11 @@ Public Class Form1
             SerialPort1.PortName = comport
             ' The link runs at 4800 baud, 8 data bits, no parity and one stop bit, and the board
             ' must use the same settings. ReadTimeout of 4000 ms limits each ReadLine in Receiver.
-            SerialPort1.BaudRate = "4800"
+            SerialPort1.BaudRate = 4800
             SerialPort1.Parity = Parity.None
             SerialPort1.StopBits = StopBits.One
             SerialPort1.DataBits = 8
-            SerialPort1.ReadTimeout = "4000"
+            SerialPort1.ReadTimeout = 4000
 
             ' Open Serial PortName
             Try
@@ -1231,7 +1230,7 @@ Public Class Form1
                 cmdwrite = "00"
                 Timer4.Enabled = True
 
-            Case 7
+            Case "7"
                 txtSerialStatusRpt.Text = "Serial Communications OK"
                 xcode = 0
                 zcode = 0
