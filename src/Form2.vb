@@ -33,7 +33,7 @@ Public Class Form2
     ''' </summary>
     Dim selectedant As String = "0"
     Dim antselected As String
-    Dim comfPort As String
+    Dim comport As String
     Dim confFile As String
     Dim totalports As Integer = 0
     ''' <summary>
@@ -53,7 +53,7 @@ Public Class Form2
         'open configuration file if it exists and store in string cfgFile, set the menu flow back to the correct state and hide buttons as needed 
 
         'read in config file and load text boxes
-        Dim try2 As Integer = 1
+        Dim number As Integer = 1
         Dim i As Integer = 0
         Dim l As Integer
         Dim com As Integer = 0
@@ -79,115 +79,115 @@ Public Class Form2
             ' trailing ";" is dropped. Once field 26 is stored, later fields match no Case and are
             ' ignored. A name that contains ";" shifts every field after it.
             If cfgFile(i) = ";" Then
-                Select Case try2
+                Select Case number
                     Case 1
                         FirewallPort = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 2
                         IPClient = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 3
                         clientConfiged = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 4
                         confAnt1.Text = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 5
                         confAnt2.Text = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 6
                         confAnt3.Text = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 7
                         confAnt4.Text = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 8
                         confAnt5.Text = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 9
                         confAnt6.Text = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 10
                         ' Setting confContN.Text raises confContN_TextChanged, which resets
                         ' selcontN to "0". That is harmless here only because the selcont fields
                         ' (cases 19 to 25) come later in the line and overwrite those resets.
                         confCont1.Text = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 11
                         confCont2.Text = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 12
                         confCont3.Text = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 13
                         confCont4.Text = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 14
                         confCont5.Text = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 15
                         confCont6.Text = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 16
                         confCont7.Text = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 17
-                        comfPort = confstr
+                        comport = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 18
                         selectedant = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 19
                         selcont1 = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 20
                         selcont2 = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 21
                         selcont3 = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 22
                         selcont4 = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 23
                         selcont5 = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 24
                         selcont6 = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 25
                         selcont7 = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                     Case 26
                         ' Field 26 is the last field the parser reads.
                         selcontall = confstr
                         confstr = ""
-                        try2 = try2 + 1
+                        number = number + 1
                 End Select
             Else
                 'adding each character to confstr until the ; chracter is reached
@@ -207,7 +207,7 @@ Public Class Form2
         ' Selects the saved port only if it is still present. Otherwise the combo box text stays
         ' blank and is saved blank next time.
         For i = com To totalports - 1
-            If cmbPort.Items(i) = comfPort Then
+            If cmbPort.Items(i) = comport Then
                 cmbPort.Text = cmbPort.Items(i)
             End If
         Next
